@@ -16,14 +16,16 @@ namespace Alrivo.AT200
 	public enum TestType
 	{
 		/// <summary>
-		/// Values are explicit and skip 3, 6 and 7, so give existing members the same numbers when
-		/// adding new ones.
+		/// Values are explicit and skip 7, so give existing members the same numbers when adding new
+		/// ones.
 		/// </summary>
 		Acuity = 0,
 		XCyl = 1,
 		Duochrome = 2,
+		None = 3,
 		Fog = 4,
 		Binocular = 5,
+		Default = 6,
 		Gratings = 8,
 		Contrast = 9,
 		Staircase = 10,
