@@ -200,7 +200,7 @@ Partial Public Class InstallWizard
         Dim lStereoType As StereoType = CType(mcStereoDropDown.SelectedItem, StereoType)
         ' Shutter stereo works only on the primary monitor, so Next is refused for any other
         ' monitor.
-        If lStereoType = StereoType.Shutter Then
+        If lStereoType = StereoType.NVidia Then
             If Not Screen.AllScreens(VFT.Monitor).Primary Then
                 Translator.ShowError("InvalidStereoMonitorTitle", "InvalidStereoMonitorMsg")
 
@@ -327,7 +327,7 @@ Partial Public Class InstallWizard
                 mcStereoBackPicker.Color = System.Drawing.Color.White
                 mcStereoForePicker.Color = System.Drawing.Color.Black
                 mcSwapStereoCheck.Checked = False
-            Case StereoType.InfiniteZCardboard, StereoType.Shutter
+            Case StereoType.Interlaced, StereoType.NVidia
                 mcAnaglyphicBackPicker.Color = System.Drawing.Color.Black
                 mcStereoBackPicker.Color = VFT.StereoBackColor
                 mcStereoForePicker.Color = VFT.StereoForeColor
