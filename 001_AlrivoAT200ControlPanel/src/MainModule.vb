@@ -311,7 +311,9 @@ Module MainModule
     If Application.MessageLoop Then
       Application.Exit()
     Else
-      ' Exit code 1 marks an exit during startup, before the message loop ran.
+      ' Exit code 1 marks an exit during startup, before the message loop ran. Mono also reports no
+      ' message loop after a modal dialog has closed, and its tray icon must go before the exit.
+      mNotifyIcon.Dispose()
       Environment.Exit(1)
     End If
   End Sub

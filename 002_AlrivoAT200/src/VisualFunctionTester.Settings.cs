@@ -171,16 +171,30 @@ namespace Alrivo.AT200
 			set { m_Settings.VerticalResolution = value; UpdateScale(); }
 		}
 
+		/// <summary>
+		/// Read and set as copies, so that a list being edited reaches the tester only when it is set.
+		/// </summary>
 		public ArrayList Charts
 		{
-			get { return m_Settings.Charts; }
-			set { m_Settings.Charts = value; }
+			get { return CopyCharts(m_Settings.Charts); }
+			set { m_Settings.Charts = CopyCharts(value); }
 		}
 
 		public ArrayList FixationCharts
 		{
-			get { return m_Settings.FixationCharts; }
-			set { m_Settings.FixationCharts = value; }
+			get { return CopyCharts(m_Settings.FixationCharts); }
+			set { m_Settings.FixationCharts = CopyCharts(value); }
+		}
+
+		private static ArrayList CopyCharts(ArrayList sCharts)
+		{
+			ArrayList lCopy = new ArrayList();
+			foreach (Chart lChart in sCharts)
+			{
+				FixationChart lFixation = lChart as FixationChart;
+				lCopy.Add(lFixation == null ? new Chart { Name = lChart.Name, FileName = lChart.FileName } : new FixationChart { Name = lChart.Name, FileName = lChart.FileName, AutoDisplay = lFixation.AutoDisplay });
+			}
+			return lCopy;
 		}
 
 		public string DeviceNumber

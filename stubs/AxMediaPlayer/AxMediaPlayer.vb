@@ -41,7 +41,7 @@ Public Class AxMediaPlayer
   End Sub
 
   Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-    e.Graphics.DrawString(mFileName & Environment.NewLine & If(mPlaying, "Playing", "Stopped"), Font, Brushes.Black, ClientRectangle)
+    e.Graphics.DrawString(mFileName & Environment.NewLine & If(mPlaying, "Playing", "Stopped"), Font, Brushes.White, ClientRectangle)
   End Sub
 
 End Class

@@ -20,7 +20,7 @@ namespace Alrivo.AT200.Tests
 			lTester.ViewingDistance = 2.5;
 			lTester.DeviceNumber = "SMART PHONE";
 			lTester.StereoBackColor = System.Drawing.Color.Blue;
-			lTester.FixationCharts.Add(new FixationChart { Name = "Cross", FileName = "cross.bmp", AutoDisplay = true });
+			lTester.FixationCharts = new System.Collections.ArrayList { new FixationChart { Name = "Cross", FileName = "cross.bmp", AutoDisplay = true } };
 			lTester.ApplySettings();
 			lTester.Dispose();
 
