@@ -14,6 +14,7 @@ Namespace Controls
     Protected WithEvents mcFinishButton As New Button
     Protected WithEvents mcCancelButton As New Button
     Protected mCurrentPage As Integer
+    Private mPageLeftToBase As Boolean
 
     Public Sub New()
       ' Flat one-pixel tabs leave no headers to see.
@@ -94,13 +95,16 @@ Namespace Controls
     End Sub
 
     Protected Overridable Function EnableNext(ByVal sIndex As Integer) As Boolean
+      mPageLeftToBase = True
       Return FindPage(sIndex + 1, 1) >= 0
     End Function
 
     Protected Sub UpdateButtonState()
       mcBackButton.Enabled = FindPage(mCurrentPage - 1, -1) >= 0
+      mPageLeftToBase = False
       mcNextButton.Enabled = EnableNext(mCurrentPage)
-      mcFinishButton.Enabled = FindPage(mCurrentPage + 1, 1) < 0
+      ' On the last page Finish follows the derived form's EnableNext; a page left to this class finishes.
+      mcFinishButton.Enabled = FindPage(mCurrentPage + 1, 1) < 0 AndAlso (mPageLeftToBase OrElse mcNextButton.Enabled)
     End Sub
 
     Private Sub mcBackButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mcBackButton.Click

@@ -109,7 +109,7 @@ Public Class InstallWizardTests
   Public Sub SkipPageShowsEachModesPagesAndBackWorksOnEvery(ByVal sMode As InstallWizard.Modes, ByVal sPages As String)
     Dim lWizard As InstallWizard = Open(sMode)
     Dim lPages As String = Page(lWizard).ToString()
-    Do While Not Ctl(Of Button)(lWizard, "mcFinishButton").Enabled AndAlso lPages.Length < 6
+    Do While Ctl(Of Button)(lWizard, "mcNextButton").Enabled AndAlso lPages.Length < 6
       Press(lWizard, "mcNextButton")
       lPages &= Page(lWizard)
     Loop
@@ -124,16 +124,20 @@ Public Class InstallWizardTests
   End Sub
 
   <Fact()> _
-  Public Sub NextOnTheStereoConfirmPageOnlyAfterYes()
+  Public Sub NextAndFinishOnTheStereoConfirmPageOnlyAfterYes()
     Dim lWizard As InstallWizard = Open(InstallWizard.Modes.Install)
     Press(lWizard, "mcNextButton", 5)
     Dim lNext As Button = Ctl(Of Button)(lWizard, "mcNextButton")
+    Dim lFinish As Button = Ctl(Of Button)(lWizard, "mcFinishButton")
     Assert.False(lNext.Enabled)
+    Assert.False(lFinish.Enabled)
     lWizard.mcStereoYesButton.Checked = True
     Assert.True(lNext.Enabled)
+    Assert.True(lFinish.Enabled)
     Press(lWizard, "mcBackButton")
     Press(lWizard, "mcNextButton")
     Assert.False(lNext.Enabled)
+    Assert.False(lFinish.Enabled)
   End Sub
 
   <Fact()> _
