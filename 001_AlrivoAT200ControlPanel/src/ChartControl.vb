@@ -38,7 +38,10 @@ Public Class ChartControl
         Dim lChart As Chart
         Dim lIndex As Integer
         
+        ' With Play hidden and the previewed chart forgotten, the chart selected next is shown
+        ' anew, also when it is the same chart with an edited file.
         mcPlayButton.Visible = False
+        mPreviewChart = Nothing
         mcChartList.Items.Clear()
 
         For Each lChart In mCharts
@@ -97,7 +100,10 @@ Public Class ChartControl
             mcPreviewBox.Top = 0
         End If
 
+        ' The image shown before is disposed, which releases its file.
+        Dim lOldImage As Image = mcPreviewBox.Image
         mcPreviewBox.Image = lImage
+        If lOldImage IsNot Nothing Then lOldImage.Dispose()
     End Sub
 
     Protected Overridable Sub DisplayVideo(ByVal sFilename As String)
@@ -112,7 +118,7 @@ Public Class ChartControl
         Dim mExtension As String
 
         ' Reselecting the chart already shown does not reload it, so a playing clip is not
-        ' restarted.
+        ' restarted. LoadCharts clears mPreviewChart, so after a reload it is shown anew.
         If mSelectedChart Is mPreviewChart Then Exit Sub
         mPreviewChart = mSelectedChart
         ' This sets the process-wide current directory, so chart file names given as relative

@@ -38,22 +38,28 @@ Public Class ChartControlTests
   <Fact()> _
   Public Sub Job16_AddAndEditAChartEnableApplyAndAreSaved()
     Dim lFile As String = NewImage("eye.bmp", 64, 48)
+    Dim lNewFile As String = NewImage("letters.bmp", 640, 240)
     Dim lCharts As ChartControl = Open()
     Dim lName As String = Nothing
     Answer(Fill("Eye", lFile), Sub(f)
                                  lName = Ctl(Of TextBox)(f, "mcNameText").Text
-                                 Fill("Letters", lFile)(f)
+                                 Fill("Letters", lNewFile)(f)
                                End Sub)
     Press(lCharts, "mcAddChartButton")
     Assert.True(Ctl(Of Button)(lCharts.FindForm(), "mcApplyButton").Enabled)
-    Assert.True(Ctl(Of PictureBox)(lCharts, "mcPreviewBox").Visible)
+    Dim lBox As PictureBox = Ctl(Of PictureBox)(lCharts, "mcPreviewBox")
+    Dim lOldImage As Image = lBox.Image
+    Assert.True(lBox.Visible)
     Press(lCharts, "mcEditChartButton")
     Assert.Equal("Eye", lName)
-    Assert.Equal("Letters " & lFile & " ", Row(lCharts, 0))
+    Assert.Equal("Letters " & lNewFile & " ", Row(lCharts, 0))
+    ' The preview shows the edited file, and the image shown before is disposed.
+    Assert.Equal(640, lBox.Image.Width)
+    Assert.Throws(Of ArgumentException)(Function() lOldImage.Width)
     Press(lCharts.FindForm(), "mcApplyButton")
 
     Dim lChart As Chart = Reloaded().Charts(0)
-    Assert.Equal("Letters " & lFile, lChart.Name & " " & lChart.FileName)
+    Assert.Equal("Letters " & lNewFile, lChart.Name & " " & lChart.FileName)
   End Sub
 
   <Fact()> _
