@@ -48,9 +48,10 @@ Public Class ChartControl
             AddChartItem(lChart)
         Next
 
-        ' A chart chosen earlier stays selected, so after an edit, move or remove its row is found
-        ' again by its new position. Only when nothing is chosen does the first chart become
-        ' selected. With an empty list nothing is selected.
+        ' A chart chosen earlier stays selected while it is in the list, so after an edit, move or
+        ' remove its row is found again by its new position. Only when nothing is chosen does the
+        ' first chart become selected. With an empty list nothing is selected.
+        If Not mCharts.Contains(mSelectedChart) Then mSelectedChart = Nothing
         If mSelectedChart Is Nothing And mCharts.Count > 0 Then
             mSelectedChart = CType(mCharts.Item(0), Chart)
         End If

@@ -98,6 +98,9 @@ Public Class ChartControlTests
     lList.Items(0).Selected = True
     Press(lCharts, "mcRemoveChartButton")
     Assert.Equal("[B]", lState())
+    ' A new list, as LoadSettings gives, drops the selection of the old one.
+    lCharts.Charts = VFT.Charts
+    Assert.Equal("[A]BC", lState())
   End Sub
 
   <Fact()> _
