@@ -26,7 +26,9 @@ Public Class ChartForm
     End Sub
 
     Protected Overrides Function DialogDataValid() As Boolean
-        ' A missing file blocks saving.
+        ' A missing file blocks saving. A bare name is looked for in the media folder, as the
+        ' preview does.
+        Directory.SetCurrentDirectory(MediaDir())
         If Not File.Exists(mcFileNameText.Text) Then
             MsgBox("The file you specified does not exist", MsgBoxStyle.Critical, "Error")
             Return False

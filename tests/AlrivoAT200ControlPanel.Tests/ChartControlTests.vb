@@ -112,6 +112,13 @@ Public Class ChartControlTests
     Assert.Equal("Error", mShown(1).Text)
     Assert.Same(mShown(0), mShown(2))
     Assert.Equal(0, Ctl(Of ListView)(lCharts, "mcChartList").Items.Count)
+
+    ' A bare name is looked for in the media folder (the program's own), whatever the current directory.
+    Dim lBareName As String = Path.GetFileName(GetType(ChartForm).Assembly.Location)
+    Directory.SetCurrentDirectory(Path.GetTempPath())
+    Answer(Fill("Program", lBareName))
+    Press(lCharts, "mcAddChartButton")
+    Assert.Equal("Program " & lBareName & " ", Row(lCharts, 0))
   End Sub
 
   <Theory()> _
