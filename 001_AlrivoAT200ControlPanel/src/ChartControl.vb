@@ -285,6 +285,7 @@ Public Class ChartControl
     Protected Overrides Sub OnLeave(ByVal e As System.EventArgs)
         mcMediaPlayer.Stop()
         mcMediaPlayer.CurrentPosition = 0
+        MyBase.OnLeave(e)
     End Sub
 
 #Region "Change Handler"

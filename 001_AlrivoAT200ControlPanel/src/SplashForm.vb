@@ -10,6 +10,7 @@ Public Class SplashForm
 
     ' Set version Text
     mcVersionLabel.Text = VersionText()
+    MyBase.OnLoad(e)
 
   End Sub
 
