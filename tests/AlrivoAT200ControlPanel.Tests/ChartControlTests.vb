@@ -36,7 +36,7 @@ Public Class ChartControlTests
   End Function
 
   <Fact()> _
-  Public Sub Job16_AddAndEditAChartEnableApplyAndAreSaved()
+  Public Sub AddAndEditAChartEnableApplyAndAreSaved()
     Dim lFile As String = NewImage("eye.bmp", 64, 48)
     Dim lNewFile As String = NewImage("letters.bmp", 640, 240)
     Dim lCharts As ChartControl = Open()
@@ -63,7 +63,7 @@ Public Class ChartControlTests
   End Sub
 
   <Fact()> _
-  Public Sub Job17_AddAFixationChartWithAutoDisplay()
+  Public Sub AddAFixationChartWithAutoDisplay()
     Dim lFile As String = NewImage("cross.bmp", 64, 64)
     Dim lTargets As ChartControl = Open(True)
     Answer(Fill("Cross", lFile, True))

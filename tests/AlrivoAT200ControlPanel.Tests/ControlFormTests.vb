@@ -13,7 +13,7 @@ Public Class ControlFormTests
   End Function
 
   <Fact()> _
-  Public Sub Job9_SearchFindsTheHandsetAndRefreshesTheIDLabel()
+  Public Sub SearchFindsTheHandsetAndRefreshesTheIDLabel()
     Dim lForm As ControlForm = Open()
     Assert.Equal("", lForm.mcIDLabel.Text)
     Dim lNext As Boolean = True
@@ -32,7 +32,7 @@ Public Class ControlFormTests
   <Theory()> _
   <InlineData("AT20 Phone", "AT20 Phone")> _
   <InlineData(Nothing, "00:11:22:33:44:55")> _
-  Public Sub Job12_OpensWithTheSettingsLoaded(ByVal sDongle As String, ByVal sID As String)
+  Public Sub OpensWithTheSettingsLoaded(ByVal sDongle As String, ByVal sID As String)
     Environment.SetEnvironmentVariable("AT200_DONGLE", sDongle)
     VFT.DeviceNumber = "00:11:22:33:44:55"
     VFT.Charts = New Collections.ArrayList From {New Chart With {.Name = "Letters", .FileName = "letters.bmp"}, _
@@ -48,7 +48,7 @@ Public Class ControlFormTests
   End Sub
 
   <Fact()> _
-  Public Sub Job13_ScreenTabApplyKeepsTheSettingsAcrossARestart()
+  Public Sub ScreenTabApplyKeepsTheSettingsAcrossARestart()
     Dim lForm As ControlForm = Open()
     lForm.mcImperialButton.PerformClick()
     lForm.mcMirrorButton.PerformClick()
@@ -100,7 +100,7 @@ Public Class ControlFormTests
   End Sub
 
   <Fact()> _
-  Public Sub Job14_HideDisplayTogglesTheDisplayAtOnce()
+  Public Sub HideDisplayTogglesTheDisplayAtOnce()
     Dim lForm As ControlForm = Open()
     lForm.mcHideDisplayButton.PerformClick()
     Assert.True(VFT.DisplayHidden)
@@ -111,7 +111,7 @@ Public Class ControlFormTests
   End Sub
 
   <Fact()> _
-  Public Sub Job15_CalibrateHidesThePanelAndReloadsTheScreenSettings()
+  Public Sub CalibrateHidesThePanelAndReloadsTheScreenSettings()
     Dim lForm As ControlForm = Open()
     lForm.mcCalibrateButton.PerformClick()
     Assert.False(lForm.Visible)
@@ -128,7 +128,7 @@ Public Class ControlFormTests
   End Sub
 
   <Fact()> _
-  Public Sub Job18_DuochromeColoursAreApplied()
+  Public Sub DuochromeColoursAreApplied()
     Dim lForm As ControlForm = Open()
     lForm.mcTabControl.SelectedTab = lForm.mcSettings
     lForm.mcDuoLeftPicker.Color = Color.Blue
@@ -141,7 +141,7 @@ Public Class ControlFormTests
   End Sub
 
   <Fact()> _
-  Public Sub Job19_LicenceInstallShowsTheFormAndEvaluationFollows()
+  Public Sub LicenceInstallShowsTheFormAndEvaluationFollows()
     VFT.EvaluationMode = False
     Dim lForm As ControlForm = Open()
     lForm.mcTabControl.SelectedTab = lForm.mcLicense
@@ -154,7 +154,7 @@ Public Class ControlFormTests
   End Sub
 
   <Fact()> _
-  Public Sub Job20_HelpShowsHelpErrorWhenTheManualCannotBeOpened()
+  Public Sub HelpShowsHelpErrorWhenTheManualCannotBeOpened()
     Dim lForm As ControlForm = Open()
     Answer(CloseForm)
     lForm.mcHelpButton.PerformClick()
@@ -162,7 +162,7 @@ Public Class ControlFormTests
   End Sub
 
   <Fact()> _
-  Public Sub Job21_TerminateDisposesTheTesterAndExits()
+  Public Sub TerminateDisposesTheTesterAndExits()
     Dim lForm As ControlForm = Open()
     Dim lTimer As New Timer With {.Interval = 50}
     Dim lTicks As Integer

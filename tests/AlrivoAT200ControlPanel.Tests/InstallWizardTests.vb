@@ -14,7 +14,7 @@ Public Class InstallWizardTests
   End Function
 
   <Fact()> _
-  Public Sub Job7_InstallSavesTheSettingsAndReopensTheDeviceAsSmartPhone()
+  Public Sub InstallSavesTheSettingsAndReopensTheDeviceAsSmartPhone()
     Dim lWizard As InstallWizard = Open(InstallWizard.Modes.Install)
     Press(lWizard, "mcNextButton", 2)
     lWizard.mcMirrorButton.Checked = True
@@ -47,7 +47,7 @@ Public Class InstallWizardTests
   End Sub
 
   <Fact()> _
-  Public Sub Job8_CalibrateStartsOnTheUnitsPageAndKeepsTheDevice()
+  Public Sub CalibrateStartsOnTheUnitsPageAndKeepsTheDevice()
     VFT.DeviceNumber = "00:11:22:33:44:55"
     Dim lWizard As InstallWizard = Open(InstallWizard.Modes.Calibrate)
     Assert.Equal(lWizard.IndexOf(lWizard.mcUnitSelectorPage), Page(lWizard))
@@ -61,7 +61,7 @@ Public Class InstallWizardTests
   End Sub
 
   <Fact()> _
-  Public Sub Job10_ShutterStereoIsRefusedOnTheSecondMonitorOnly()
+  Public Sub ShutterStereoIsRefusedOnTheSecondMonitorOnly()
     Assert.False(Screen.AllScreens(1).Primary)
     Dim lWizard As InstallWizard = Open(InstallWizard.Modes.Install)
     Press(lWizard, "mcNextButton", 2)
@@ -81,7 +81,7 @@ Public Class InstallWizardTests
   End Sub
 
   <Fact()> _
-  Public Sub Job11_UnitsSwitchConvertsDistanceAndPanelSizeAndTheirBounds()
+  Public Sub UnitsSwitchConvertsDistanceAndPanelSizeAndTheirBounds()
     Dim lWizard As InstallWizard = Open(InstallWizard.Modes.Install)
     Press(lWizard, "mcNextButton")
     lWizard.mcImperialButton.Checked = True

@@ -7,7 +7,7 @@ Public Class MainModuleTests
   Inherits FormTests
 
   <Fact()> _
-  Public Sub Job1_FirstStartEvaluatesShowsTheTrayIconAndOpensTheInstallWizard()
+  Public Sub FirstStartEvaluatesShowsTheTrayIconAndOpensTheInstallWizard()
     Dim lVersion As String = Nothing
     Answer(Sub(f)
              For Each lForm As Form In Application.OpenForms
@@ -32,7 +32,7 @@ Public Class MainModuleTests
   End Sub
 
   <Fact()> _
-  Public Sub Job3_EvaluationDialogInstallShowsLicenceFormAndContinueEvaluates()
+  Public Sub EvaluationDialogInstallShowsLicenceFormAndContinueEvaluates()
     Dim lDays As String = Nothing
     Answer(Click("mcInstallButton"), CloseForm, _
            Sub(f)
@@ -49,7 +49,7 @@ Public Class MainModuleTests
   End Sub
 
   <Fact()> _
-  Public Sub Job4_NoDongleShowsTheDongleErrorThenTheInstallWizard()
+  Public Sub NoDongleShowsTheDongleErrorThenTheInstallWizard()
     VFT.DeviceNumber = "SMART PHONE"
     VFT.ApplySettings()
     Environment.SetEnvironmentVariable("AT200_DONGLE", "none")
@@ -61,7 +61,7 @@ Public Class MainModuleTests
   End Sub
 
   <Fact()> _
-  Public Sub Job5_ChangedDisplayShowsTheMessageThenOneCalibrateWizard()
+  Public Sub ChangedDisplayShowsTheMessageThenOneCalibrateWizard()
     VFT.DeviceNumber = "SMART PHONE"
     VFT.ApplySettings()
     Answer(CloseForm, CloseForm)
