@@ -21,7 +21,6 @@ Public Class ControlForm
 
     mLoading = True
 
-    Dim text As String = String.Format("{0}, {1}", VersionText(), GetExecutableDateText("MM/yyyy"))
     mcVersionLabel.Text = String.Format("{0}, {1}", VersionText(), GetExecutableDateText("MM/yyyy"))
 
     LoadScreenSettings()
@@ -76,7 +75,7 @@ Public Class ControlForm
     ' Read the distance back into the units VFT.ViewingDistance uses, with the old factor, before
     ' the factor changes. For example, 3.00 shown in metres gives 3, and switching to imperial
     ' then shows 3 × 3.281 = 9.843 feet.
-    Dim centimeters As Double = mcDistanceUpDown.Value / mDistanceConversion
+    Dim lMeters As Double = mcDistanceUpDown.Value / mDistanceConversion
 
     If mcImperialButton.Checked Then
       mScreenConversion = 39.37
@@ -94,7 +93,7 @@ Public Class ControlForm
     ' feet the range is 3.281 to 32.81.
     mcDistanceUpDown.Minimum = 1 * mDistanceConversion
     mcDistanceUpDown.Maximum = 10 * mDistanceConversion
-    mcDistanceUpDown.Value = centimeters * mDistanceConversion
+    mcDistanceUpDown.Value = lMeters * mDistanceConversion
 
   End Sub
 
