@@ -279,7 +279,6 @@ Partial Public Class InstallWizard
     Private Sub LoadScreenSettings()
         ' Units
         Dim lCurrentUnits As MeasurementSystem = VFT.MeasurementSystem
-        Dim lCurrentDeviceType As DeviceType = VFT.DeviceType
         mcMetricButton.Checked = (lCurrentUnits = MeasurementSystem.Metric)
         mcImperialButton.Checked = (lCurrentUnits = MeasurementSystem.Imperial)
         ' Runs after the unit buttons are set and before any value is loaded, so the conversion
