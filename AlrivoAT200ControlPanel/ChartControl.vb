@@ -28,10 +28,10 @@ Public Class ChartControl
     End Property
 
     Protected Overridable Sub AddChartItem(ByVal sChart As Chart)
-        Dim mNewItem As New ListViewItem(sChart.Name)
+        Dim lItem As New ListViewItem(sChart.Name)
 
-        mNewItem.SubItems.Add(sChart.FileName)
-        mcChartList.Items.Add(mNewItem)
+        lItem.SubItems.Add(sChart.FileName)
+        mcChartList.Items.Add(lItem)
     End Sub
 
     Protected Overridable Sub LoadCharts()
@@ -85,18 +85,18 @@ Public Class ChartControl
         ' The preview is fitted to the panel while keeping the image's aspect ratio. For example,
         ' a 640x240 image in the 157x118 panel becomes 157 wide and 59 high, with a top offset of
         ' 30.
-        Dim mWidthRatio As Single = CSng(mcPreviewPanel.Width / mcPreviewPanel.Height)
+        Dim lPanelRatio As Single = CSng(mcPreviewPanel.Width / mcPreviewPanel.Height)
         Dim lImage As Image = Image.FromFile(sFilename)
-        Dim mImageRatio As Single = CSng(lImage.Width / lImage.Height)
+        Dim lImageRatio As Single = CSng(lImage.Width / lImage.Height)
 
-        If mImageRatio > mWidthRatio Then
+        If lImageRatio > lPanelRatio Then
             mcPreviewBox.Width = mcPreviewPanel.Width
-            mcPreviewBox.Height = CInt(mcPreviewBox.Width / mImageRatio)
+            mcPreviewBox.Height = CInt(mcPreviewBox.Width / lImageRatio)
             mcPreviewBox.Top = CInt((mcPreviewPanel.Height - mcPreviewBox.Height) / 2)
             mcPreviewBox.Left = 0
         Else
             mcPreviewBox.Height = mcPreviewPanel.Height
-            mcPreviewBox.Width = CInt(mcPreviewBox.Height * mImageRatio)
+            mcPreviewBox.Width = CInt(mcPreviewBox.Height * lImageRatio)
             mcPreviewBox.Left = CInt((mcPreviewPanel.Width - mcPreviewBox.Width) / 2)
             mcPreviewBox.Top = 0
         End If
@@ -116,7 +116,7 @@ Public Class ChartControl
     End Sub
 
     Protected Overridable Sub DisplayPreview()
-        Dim mExtension As String
+        Dim lExtension As String
 
         ' Reselecting the chart already shown does not reload it, so a playing clip is not
         ' restarted. LoadCharts clears mPreviewChart, so after a reload it is shown anew.
@@ -134,13 +134,13 @@ Public Class ChartControl
             mcErrorLabel.Visible = False
             ' Extensions are compared in upper case, so ".jpg" and ".JPG" match. Any other
             ' extension leaves the panel as it was.
-            mExtension = UCase$(Path.GetExtension(mSelectedChart.FileName))
-            If mExtension = ".JPG" OrElse mExtension = ".BMP" Then
+            lExtension = UCase$(Path.GetExtension(mSelectedChart.FileName))
+            If lExtension = ".JPG" OrElse lExtension = ".BMP" Then
                 mcPlayButton.Visible = False
                 DisplayImage(mSelectedChart.FileName)
                 mcMediaPlayer.Visible = False
                 mcPreviewBox.Visible = True
-            ElseIf mExtension = ".AVI" OrElse mExtension = ".MPG" Then
+            ElseIf lExtension = ".AVI" OrElse lExtension = ".MPG" Then
                 mcPlayButton.Visible = True
                 DisplayVideo(mSelectedChart.FileName)
                 mcMediaPlayer.Visible = True
@@ -191,14 +191,14 @@ Public Class ChartControl
 
 #Region "Add"
     Protected Overridable Sub mcAddChartButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mcAddChartButton.Click
-        Dim mForm As ChartForm
-        Dim mChart As Chart
+        Dim lForm As ChartForm
+        Dim lChart As Chart
 
-        mForm = NewChartForm()
-        mChart = NewChart()
+        lForm = NewChartForm()
+        lChart = NewChart()
 
-        If mForm.Edit(mChart, Me) Then
-            mCharts.Add(mChart)
+        If lForm.Edit(lChart, Me) Then
+            mCharts.Add(lChart)
             LoadCharts()
             ' A new chart is appended, so its row is the last one.
             mcChartList.Items(mcChartList.Items.Count - 1).Selected = True
@@ -209,12 +209,12 @@ Public Class ChartControl
 
 #Region "Edit"
     Protected Overridable Sub mcEditChartButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mcEditChartButton.Click
-        Dim mForm As ChartForm
+        Dim lForm As ChartForm
 
-        mForm = NewChartForm()
+        lForm = NewChartForm()
 
         If mSelectedChart IsNot Nothing Then
-            If mForm.Edit(mSelectedChart, Me) Then
+            If lForm.Edit(mSelectedChart, Me) Then
                 LoadCharts()
                 RaiseEvent ChartChanged(Me, New System.EventArgs())
             End If
