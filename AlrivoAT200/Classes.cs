@@ -1,5 +1,3 @@
-using Microsoft.VisualC;
-
 namespace Alrivo.AT200
 {
 	public class Chart
