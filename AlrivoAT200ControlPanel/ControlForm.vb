@@ -200,7 +200,7 @@ Public Class ControlForm
     'Open calibration wizard
     mInstallWizard = New InstallWizard
     ' The form stays hidden until the wizard's FormClosed handler shows it again and reloads the
-    ' screen settings.
+    ' screen settings and the Hide/Show Display button.
     Me.Visible = False
     mInstallWizard.Display(InstallWizard.Modes.Calibrate, False, False)
   End Sub
@@ -211,6 +211,7 @@ Public Class ControlForm
                 ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles mInstallWizard.FormClosed
     Me.Visible = True
     LoadScreenSettings()
+    UpdateHideDisplayButton()
     ' Clearing the reference means each calibration opens a new wizard.
     mInstallWizard = Nothing
   End Sub

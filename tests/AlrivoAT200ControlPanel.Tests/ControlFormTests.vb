@@ -113,6 +113,7 @@ Public Class ControlFormTests
   <Fact()> _
   Public Sub CalibrateHidesThePanelAndReloadsTheScreenSettings()
     Dim lForm As ControlForm = Open()
+    lForm.mcHideDisplayButton.PerformClick()
     lForm.mcCalibrateButton.PerformClick()
     Assert.False(lForm.Visible)
     Dim lWizard As InstallWizard = InstallWizard.ActiveInstance
@@ -125,6 +126,7 @@ Public Class ControlFormTests
 
     Assert.True(lForm.Visible)
     Assert.Equal(5.0, lForm.mcDistanceUpDown.Value)
+    Assert.Equal("Hide Display", lForm.mcHideDisplayButton.Text)
   End Sub
 
   <Fact()> _
